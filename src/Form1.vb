@@ -114,7 +114,7 @@ Public Class Form1
         NotifyIcon1.Visible = True
 
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' The Update menu is shown only while an activity is current. It is set visible in
         ' addActivity and hidden again on Finished.
         UpdateActivityToolStripMenuItem.Visible = False
