@@ -1,10 +1,8 @@
 Public Class ReportForm
 
     Private Sub ReportForm_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ' Closing only hides the report, so Form1 can show it again. Exit still quits.
-        If e.CloseReason = CloseReason.UserClosing Then
-            Me.Hide()
-            e.Cancel = True
-        End If
+        ' Closing only hides the report, so the Report menu can show it again.
+        Me.Hide()
+        e.Cancel = True
     End Sub
 End Class
