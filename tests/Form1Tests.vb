@@ -57,6 +57,17 @@ Public Class Form1Tests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Clicks the close box; tells whether the window went on to close.
+    ''' </summary>
+    Private Shared Function CloseBox(ByVal window As Form) As Boolean
+        Dim closed As Boolean = False
+        AddHandler window.FormClosed, Sub() closed = True
+        window.Close()
+        Application.DoEvents()
+        Return closed
+    End Function
+
     Private Sub NewActivity(ByVal subject As String, ByVal duration As Integer, ByVal unit As String, Optional ByVal typedTags As String = "")
         Click(form.NewActivityToolStripMenuItem)
         form.SubjectTextBox.Text = subject
@@ -105,6 +116,7 @@ Public Class Form1Tests
     Public Sub NewActivityListsStoredTagsAndClearsFields()
         Started()
         NewActivity("Reading", 0, "Minute", "book, paper")
+        NewActivity("Writing", 0, "Minute", "book")
         Click(form.NewActivityToolStripMenuItem)
 
         Assert.IsTrue(form.Visible)
@@ -277,8 +289,7 @@ Public Class Form1Tests
         Dim report As ReportForm = Application.OpenForms.OfType(Of ReportForm)().Single()
         Dim listed As DataTable = report.DataGridView1.DataSource
         CollectionAssert.AreEquivalent(New String() {"First", "Second"}, listed.Rows.Cast(Of DataRow)().Select(Function(r) r("ActivityTitle")))
-        report.Close()
-        Application.DoEvents()
+        Assert.IsFalse(CloseBox(report))
         Assert.IsFalse(report.Visible)
 
         Click(form.ReportToolStripMenuItem)
@@ -291,10 +302,8 @@ Public Class Form1Tests
     Public Sub CloseBoxHidesTheWindowToTheTray()
         Started()
         Click(form.NewActivityToolStripMenuItem)
-        form.Close()
-        Application.DoEvents()
 
-        Assert.IsFalse(form.IsDisposed)
+        Assert.IsFalse(CloseBox(form))
         Assert.IsFalse(form.Visible)
         Assert.IsTrue(form.NotifyIcon1.Visible)
     End Sub
