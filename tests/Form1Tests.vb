@@ -8,10 +8,11 @@ Imports MyHistory.myHistoryDataSetTableAdapters
 <TestFixture>
 Public Class Form1Tests
     Private form As Form1
+    Private folder As String
 
     <SetUp>
     Public Sub MakeDatabase()
-        Dim folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
+        folder = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString())
         Directory.CreateDirectory(folder)
         AppDomain.CurrentDomain.SetData("DataDirectory", folder)
         Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
@@ -33,14 +34,14 @@ Public Class Form1Tests
             form.Dispose()
             form = Nothing
         End If
+        Directory.Delete(folder, True)
     End Sub
 
-    Private Function Started() As Form1
+    Private Sub Started()
         form = New Form1()
         form.Show()
         Application.DoEvents()
-        Return form
-    End Function
+    End Sub
 
     Private Shared Sub Fire(ByVal timer As Timer)
         GetType(Timer).GetMethod("OnTick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(timer, New Object() {EventArgs.Empty})
@@ -81,6 +82,16 @@ Public Class Form1Tests
     Private Shared Function Stored() As myHistoryDataSet.historyDataTable
         Return New historyTableAdapter().GetData()
     End Function
+
+    ''' <summary>
+    ''' Stores an earlier start for the only activity, as if it had begun then.
+    ''' </summary>
+    Private Shared Sub MoveStart(ByVal startTime As Date)
+        Dim ta As New historyTableAdapter()
+        Dim data As myHistoryDataSet.historyDataTable = ta.GetData()
+        data.Item(0).StartTime = startTime
+        ta.Update(data)
+    End Sub
 
     Private Shared Function TagsOf(ByVal id As Integer) As String()
         Return New TagHistorySetTableAdapter().GetDataByHistoryID(id).Select(Function(row) row.TagName).OrderBy(Function(name) name).ToArray()
@@ -252,10 +263,7 @@ Public Class Form1Tests
     Public Sub FinishedStoresTheFinishTimeAndWholeMinutes()
         Started()
         NewActivity("Cooking", 30, "Minute")
-        Dim ta As New historyTableAdapter()
-        Dim data As myHistoryDataSet.historyDataTable = ta.GetData()
-        data.Item(0).StartTime = Now.AddSeconds(-95)
-        ta.Update(data)
+        MoveStart(Now.AddSeconds(-95))
         Click(form.UpdateActivityToolStripMenuItem)
         Click(form.FinishedBtn)
 
@@ -331,10 +339,7 @@ Public Class Form1Tests
         Assert.AreEqual("1 day(s) 23 hour(s) 59 minute(s) 59 seconds(s) ", form.NotifyIcon1.Text)
 
         ' Started 23.5 hours ago for 2 days: the zero hours still stand after the day.
-        Dim ta As New historyTableAdapter()
-        Dim data As myHistoryDataSet.historyDataTable = ta.GetData()
-        data.Item(0).StartTime = Now.AddHours(-23.5)
-        ta.Update(data)
+        MoveStart(Now.AddHours(-23.5))
         Click(form.UpdateActivityToolStripMenuItem)
         Click(form.ContinueBtn)
         Fire(form.Timer2)
