@@ -176,13 +176,14 @@ Public Class Form1
 
 
         SubjectTextBox.AutoCompleteCustomSource.Add(SubjectTextBox.Text)
-        ' A zero duration means no countdown, so Timer1 is stopped.
+        ' A zero duration means no countdown, so Timer1 is stopped and the deadline cleared.
         If DurationNumericUpDown.Value > 0 Then
             deadline = getDeadline(ActivityStartTimePicker.Value, DurationNumericUpDown.Value, UnitComboBox.SelectedItem)
             If deadline <> #12:00:00 AM# Then
                 ' The interval is in milliseconds, so it must be positive when this runs. For
-                ' example, a deadline 90 minutes away gives 5400 s * 1000 = 5,400,000 ms.
-                Timer1.Interval = DateDiff(DateInterval.Second, Now(), deadline) * 1000
+                ' example, a deadline 90 minutes away gives 5400 s * 1000 = 5,400,000 ms. It is
+                ' capped at the longest interval (about 24.8 days); Timer1_Tick waits out the rest.
+                Timer1.Interval = Math.Min(DateDiff(DateInterval.Second, Now(), deadline) * 1000, Integer.MaxValue)
                 Timer1.Start()
                 Timer2.Start()
             End If
@@ -190,6 +191,7 @@ Public Class Form1
         Else
             Timer1.Stop()
             Timer1.Enabled = False
+            deadline = #12:00:00 AM#
         End If
 
     End Sub
@@ -231,7 +233,7 @@ Public Class Form1
             ' start-time picker. updateActivity counts from the picker value instead.
             deadline = getDeadline(Now, DurationNumericUpDown.Value, UnitComboBox.SelectedItem)
             If deadline <> #12:00:00 AM# Then
-                Timer1.Interval = DateDiff(DateInterval.Second, Now(), deadline) * 1000
+                Timer1.Interval = Math.Min(DateDiff(DateInterval.Second, Now(), deadline) * 1000, Integer.MaxValue)
                 Timer1.Start()
                 Timer2.Start()
             End If
@@ -239,6 +241,7 @@ Public Class Form1
         Else
             Timer1.Stop()
             Timer1.Enabled = False
+            deadline = #12:00:00 AM#
         End If
 
     End Sub
@@ -274,9 +277,12 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        hideMe()
-        ' Closing only hides the form to the tray. The Exit menu is the only way to quit.
-        e.Cancel = True
+        ' Closing the window only hides the form to the tray. The Exit menu is the only way to
+        ' quit, but a logoff or shutdown still closes it.
+        If e.CloseReason = CloseReason.UserClosing Then
+            hideMe()
+            e.Cancel = True
+        End If
     End Sub
 
 
@@ -292,8 +298,13 @@ Public Class Form1
 
     ''' <summary>
     ''' Timer1 fires once at the deadline to reopen the form, then stops so it does not repeat.
+    ''' A deadline beyond the longest interval is reached in more than one wait.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        If DateDiff(DateInterval.Second, Now(), deadline) > 0 Then
+            Timer1.Interval = Math.Min(DateDiff(DateInterval.Second, Now(), deadline) * 1000, Integer.MaxValue)
+            Return
+        End If
         showMe(currentID)
         Timer1.Stop()
     End Sub
@@ -345,7 +356,8 @@ Public Class Form1
 
         ' Refuse to continue while the recomputed deadline is already past. Otherwise
         ' updateActivity would set Timer1 to a zero or negative interval, which the timer rejects.
-        If dl <> #12:00:00 AM# And dl < Now Then
+        ' A zero duration has no countdown, so it is never past.
+        If DurationNumericUpDown.Value > 0 And dl <> #12:00:00 AM# And dl < Now Then
             MessageBox.Show("Please adjust the duration first.")
         Else
             Me.updateActivity()

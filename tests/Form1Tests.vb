@@ -48,6 +48,15 @@ Public Class Form1Tests
         Application.DoEvents()
     End Sub
 
+    ''' <summary>
+    ''' Closes the window as a logoff or shutdown does; tells whether the close was cancelled.
+    ''' </summary>
+    Private Shared Function ShutDownCancelled(ByVal window As Form) As Boolean
+        Dim closing As New FormClosingEventArgs(CloseReason.WindowsShutDown, False)
+        GetType(Form).GetMethod("OnFormClosing", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(window, New Object() {closing})
+        Return closing.Cancel
+    End Function
+
     Private Shared Sub Click(ByVal item As ToolStripItem)
         item.PerformClick()
         Application.DoEvents()
@@ -238,25 +247,36 @@ Public Class Form1Tests
     End Sub
 
     <Test>
-    Public Sub ContinuePastTheDeadlineSaysSoAndStoresNothing()
+    Public Sub ContinuePastTheDeadlineSaysSoUnlessTheDurationIsZero()
         Started()
         NewActivity("Cooking", 30, "Minute", "food")
+        MoveStart(Now.AddMinutes(-40))
         Click(form.UpdateActivityToolStripMenuItem)
         form.SubjectTextBox.Text = "Baking"
-        form.DurationNumericUpDown.Value = 0
-        Dim message As Form = Nothing
+        ' Each message box is counted and closed.
+        Dim messages As Integer = 0
         Dim closer As New Timer With {.Interval = 100}
         AddHandler closer.Tick, Sub()
-                                    closer.Stop()
-                                    message = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Modal)
-                                    message.Close()
+                                    For Each message As Form In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.Modal).ToArray()
+                                        messages += 1
+                                        message.Close()
+                                    Next
                                 End Sub
         closer.Start()
         Click(form.ContinueBtn)
 
-        Assert.IsNotNull(message)
+        Assert.AreEqual(1, messages)
         Assert.AreEqual("Cooking", Stored().Single().ActivityTitle)
         Assert.IsTrue(form.Visible)
+
+        ' A zero duration means no countdown, so it is never past.
+        form.DurationNumericUpDown.Value = 0
+        Click(form.ContinueBtn)
+        closer.Stop()
+        Assert.AreEqual(1, messages)
+        Assert.AreEqual("Baking", Stored().Single().ActivityTitle)
+        Assert.IsFalse(form.Visible)
+        Assert.IsFalse(form.Timer1.Enabled)
     End Sub
 
     <Test>
@@ -280,7 +300,15 @@ Public Class Form1Tests
     Public Sub DeadlineReopensTheWindowForTheCurrentActivity()
         Started()
         NewActivity("Cooking", 1, "Minute")
-        Fire(form.Timer1)
+        ' Started 57 seconds ago for a minute: the deadline comes in about three seconds.
+        MoveStart(Now.AddSeconds(-57))
+        Click(form.UpdateActivityToolStripMenuItem)
+        Click(form.ContinueBtn)
+        Dim giveUp As Date = Now.AddSeconds(10)
+        Do While Not form.Visible AndAlso Now < giveUp
+            Threading.Thread.Sleep(50)
+            Application.DoEvents()
+        Loop
 
         Assert.IsTrue(form.Visible)
         Assert.AreEqual("Cooking", form.SubjectTextBox.Text)
@@ -299,6 +327,7 @@ Public Class Form1Tests
         CollectionAssert.AreEquivalent(New String() {"First", "Second"}, listed.Rows.Cast(Of DataRow)().Select(Function(r) r("ActivityTitle")))
         Assert.IsFalse(CloseBox(report))
         Assert.IsFalse(report.Visible)
+        Assert.IsFalse(ShutDownCancelled(report))
 
         Click(form.ReportToolStripMenuItem)
         Assert.IsTrue(report.Visible)
@@ -314,6 +343,7 @@ Public Class Form1Tests
         Assert.IsFalse(CloseBox(form))
         Assert.IsFalse(form.Visible)
         Assert.IsTrue(form.NotifyIcon1.Visible)
+        Assert.IsFalse(ShutDownCancelled(form))
     End Sub
 
     <Test>
@@ -329,6 +359,18 @@ Public Class Form1Tests
         NewActivity("Week", 2, "Week")
         Fire(form.Timer2)
         Assert.AreEqual("Idle", form.NotifyIcon1.Text)
+
+        ' 30 days is past the longest interval: the timer waits as long as it can, then waits again.
+        NewActivity("Sabbatical", 30, "Day")
+        Assert.IsFalse(form.Visible)
+        Assert.AreEqual(Integer.MaxValue, form.Timer1.Interval)
+        Fire(form.Timer1)
+        Assert.IsFalse(form.Visible)
+        Assert.IsTrue(form.Timer1.Enabled)
+        Click(form.UpdateActivityToolStripMenuItem)
+        Click(form.ContinueBtn)
+        Assert.IsFalse(form.Visible)
+        Assert.AreEqual(Integer.MaxValue, form.Timer1.Interval)
     End Sub
 
     <Test>
