@@ -161,7 +161,7 @@ Public Class Form1
 
         Dim tagName As String
         For Each tagName In TagCheckList.CheckedItems
-            tagTa.Insert(tagName, CInt(currentID))
+            tagTa.Insert(tagName, currentID)
         Next
 
         For Each tagName In NewTagArray
@@ -170,7 +170,7 @@ Public Class Form1
             ' Typed tags are comma-separated and trimmed. Blank entries are skipped, and so are
             ' names already checked, so a tag is not inserted twice.
             If tagName.Trim.Length > 0 AndAlso Not TagCheckList.CheckedItems.Contains(tagName.Trim) Then
-                tagTa.Insert(tagName.Trim, CInt(currentID))
+                tagTa.Insert(tagName.Trim, currentID)
             End If
         Next
 
@@ -217,12 +217,12 @@ Public Class Form1
         Dim tagTa As New myHistoryDataSetTableAdapters.TagHistoryTableAdapter
         Dim tagName As String
         For Each tagName In TagCheckList.CheckedItems
-            tagTa.Insert(tagName, CInt(currentID))
+            tagTa.Insert(tagName, currentID)
         Next
         For Each tagName In NewTagArray
 
             If tagName.Trim.Length > 0 AndAlso Not TagCheckList.CheckedItems.Contains(tagName.Trim) Then
-                tagTa.Insert(tagName.Trim, CInt(currentID))
+                tagTa.Insert(tagName.Trim, currentID)
             End If
 
         Next
@@ -380,10 +380,8 @@ Public Class Form1
         Dim ta As New myHistoryDataSetTableAdapters.historyTableAdapter
         Dim data As myHistoryDataSet.historyDataTable = ta.GetDataBy(currentID)
         If data.Count > 0 Then
-            Dim unit As String = data.Item(0).DurationUnit
-            Dim starttime As DateTime = data.Item(0).StartTime
             ' DateDiff truncates to whole minutes, so 95 seconds between start and finish gives 1.
-            data.Item(0).ActualDuration = DateDiff(DateInterval.Minute, starttime, finishedTime)
+            data.Item(0).ActualDuration = DateDiff(DateInterval.Minute, data.Item(0).StartTime, finishedTime)
             data.Item(0).ActualFinishTime = finishedTime
             ta.Update(data)
 
