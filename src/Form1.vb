@@ -61,9 +61,8 @@ Public Class Form1
             Case "Day"
                 UnitComboBox.SelectedIndex = 2
             Case Else
-                ' #12:00:00 AM# is midnight of the minimum date. Throughout this form it means "no
-                ' deadline".
-                deadline = #12:00:00 AM#
+                ' Throughout this form Date.MinValue means "no deadline".
+                deadline = Date.MinValue
         End Select
 
         Dim tagTa As New myHistoryDataSetTableAdapters.TagHistorySetTableAdapter
@@ -138,7 +137,7 @@ Public Class Form1
             Case "Day"
                 getDeadline = starttime.AddDays(duration)
             Case Else
-                getDeadline = #12:00:00 AM#
+                getDeadline = Date.MinValue
         End Select
     End Function
 
@@ -179,7 +178,7 @@ Public Class Form1
         ' A zero duration means no countdown, so Timer1 is stopped and the deadline cleared.
         If DurationNumericUpDown.Value > 0 Then
             deadline = getDeadline(ActivityStartTimePicker.Value, DurationNumericUpDown.Value, UnitComboBox.SelectedItem)
-            If deadline <> #12:00:00 AM# Then
+            If deadline <> Date.MinValue Then
                 ' The interval is in milliseconds, so it must be positive when this runs. For
                 ' example, a deadline 90 minutes away gives 5400 s * 1000 = 5,400,000 ms. It is
                 ' capped at the longest interval (about 24.8 days); Timer1_Tick waits out the rest.
@@ -191,7 +190,7 @@ Public Class Form1
         Else
             Timer1.Stop()
             Timer1.Enabled = False
-            deadline = #12:00:00 AM#
+            deadline = Date.MinValue
         End If
 
     End Sub
@@ -232,7 +231,7 @@ Public Class Form1
             ' A new activity's countdown starts from the moment it is saved, not from the
             ' start-time picker. updateActivity counts from the picker value instead.
             deadline = getDeadline(Now, DurationNumericUpDown.Value, UnitComboBox.SelectedItem)
-            If deadline <> #12:00:00 AM# Then
+            If deadline <> Date.MinValue Then
                 Timer1.Interval = Math.Min(DateDiff(DateInterval.Second, Now(), deadline) * 1000, Integer.MaxValue)
                 Timer1.Start()
                 Timer2.Start()
@@ -241,7 +240,7 @@ Public Class Form1
         Else
             Timer1.Stop()
             Timer1.Enabled = False
-            deadline = #12:00:00 AM#
+            deadline = Date.MinValue
         End If
 
     End Sub
@@ -312,7 +311,7 @@ Public Class Form1
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
-        If deadline <> #12:00:00 AM# Then
+        If deadline <> Date.MinValue Then
             Dim startString As String = ""
 
             ' Countdown text for the tray tooltip. Each smaller unit is the remainder of the
@@ -357,7 +356,7 @@ Public Class Form1
         ' Refuse to continue while the recomputed deadline is already past. Otherwise
         ' updateActivity would set Timer1 to a zero or negative interval, which the timer rejects.
         ' A zero duration has no countdown, so it is never past.
-        If DurationNumericUpDown.Value > 0 And dl <> #12:00:00 AM# And dl < Now Then
+        If DurationNumericUpDown.Value > 0 And dl <> Date.MinValue And dl < Now Then
             MessageBox.Show("Please adjust the duration first.")
         Else
             Me.updateActivity()
