@@ -14,7 +14,7 @@ Public Class Form1
         Application.Exit()
     End Sub
 
-    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateActivityToolStripMenuItem.Click
+    Private Sub UpdateActivityToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateActivityToolStripMenuItem.Click
         showMe(currentID)
     End Sub
 
@@ -29,8 +29,8 @@ Public Class Form1
     End Sub
 
     Private Sub initTagList()
-        Dim TagTable As New myHistoryDataSetTableAdapters.TagHistorySetTableAdapter
-        Dim TagData As myHistoryDataSet.TagHistorySetDataTable = TagTable.GetDistinctData()
+        Dim TagAdapter As New myHistoryDataSetTableAdapters.TagHistorySetTableAdapter
+        Dim TagData As myHistoryDataSet.TagHistorySetDataTable = TagAdapter.GetDistinctData()
         TagCheckList.Items.Clear()
         Dim TagRow As myHistoryDataSet.TagHistorySetRow
         For Each TagRow In TagData.Rows
@@ -66,9 +66,9 @@ Public Class Form1
         End Select
 
         Dim tagTa As New myHistoryDataSetTableAdapters.TagHistorySetTableAdapter
-        Dim data_id As myHistoryDataSet.TagHistorySetDataTable = tagTa.GetDataByHistoryID(ID)
+        Dim tagData As myHistoryDataSet.TagHistorySetDataTable = tagTa.GetDataByHistoryID(ID)
         Dim row As myHistoryDataSet.TagHistorySetRow
-        For Each row In data_id.Rows
+        For Each row In tagData.Rows
             Dim i As Integer
             For i = 0 To TagCheckList.Items.Count - 1
                 If TagCheckList.Items.Item(i) = row.TagName Then
@@ -113,7 +113,7 @@ Public Class Form1
         NotifyIcon1.Visible = True
 
     End Sub
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+    Private Sub Form1_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         ' The Update menu is shown only while an activity is current. It is set visible in
         ' addActivity and hidden again on Finished.
         UpdateActivityToolStripMenuItem.Visible = False
@@ -249,7 +249,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKBtn.Click
+    Private Sub OKBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKBtn.Click
 
 
         ' With an empty subject nothing is saved, but the form is still hidden.
@@ -312,26 +312,26 @@ Public Class Form1
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
 
         If deadline <> Date.MinValue Then
-            Dim startString As String = ""
+            Dim countdownText As String = ""
 
             ' Countdown text for the tray tooltip. Each smaller unit is the remainder of the
             ' larger one. For example, 93784 s left gives "1 day(s) 2 hour(s) 3 minute(s) 4
             ' seconds(s)" (26 Mod 24 = 2, 1563 Mod 60 = 3). A unit is printed once any larger unit
             ' has been printed, even when it is zero.
             If DateDiff(DateInterval.Day, Now(), deadline) > 0 Then
-                startString = startString & DateDiff(DateInterval.Day, Now(), deadline) & " day(s) "
+                countdownText = countdownText & DateDiff(DateInterval.Day, Now(), deadline) & " day(s) "
             End If
 
-            If startString <> "" Or DateDiff(DateInterval.Hour, Now(), deadline) > 0 Then
-                startString = startString & DateDiff(DateInterval.Hour, Now, deadline) Mod 24 & " hour(s) "
+            If countdownText <> "" Or DateDiff(DateInterval.Hour, Now(), deadline) > 0 Then
+                countdownText = countdownText & DateDiff(DateInterval.Hour, Now, deadline) Mod 24 & " hour(s) "
             End If
 
-            If startString <> "" Or DateDiff(DateInterval.Minute, Now(), deadline) > 0 Then
-                startString = startString & DateDiff(DateInterval.Minute, Now(), deadline) Mod 60 & " minute(s) "
+            If countdownText <> "" Or DateDiff(DateInterval.Minute, Now(), deadline) > 0 Then
+                countdownText = countdownText & DateDiff(DateInterval.Minute, Now(), deadline) Mod 60 & " minute(s) "
             End If
 
-            startString = startString & DateDiff(DateInterval.Second, Now(), deadline) Mod 60 & " seconds(s) "
-            Me.NotifyIcon1.Text = startString
+            countdownText = countdownText & DateDiff(DateInterval.Second, Now(), deadline) Mod 60 & " seconds(s) "
+            Me.NotifyIcon1.Text = countdownText
 
             If deadline < Now() Then
                 Me.NotifyIcon1.Text = "Idle"
